@@ -34,8 +34,8 @@ Public Class Form1
 
             Catch
                 ' Reached when the file is empty: the first ReadLine returns Nothing, and adding
-                ' Nothing to the list throws, so this placeholder is shown instead.
-                ListBox1.Items.Add("File is empty")
+                ' Nothing to the list throws, so this message is shown instead.
+                MsgBox("File is empty", MsgBoxStyle.Exclamation, "No Data")
             Finally
                 ' Closing in Finally releases the file even when reading fails, so a later Save
                 ' can reopen it.
@@ -144,6 +144,8 @@ Public Class Form1
         ElseIf password.Text = "" Then
             MsgBox("Please enter the Password as all data is required", MsgBoxStyle.Exclamation, "Data Missing")
             password.Focus()
+        ElseIf (host.Text & port.Text & username.Text & password.Text).Contains(":") Then
+            MsgBox("Please enter the data without "":"" as it separates the fields", MsgBoxStyle.Exclamation, "Data Error")
         Else
             ' These strings must match the combo items exactly. A leading "#" marks the entry as
             ' commented out.
@@ -189,6 +191,10 @@ Public Class Form1
         ElseIf password.Text = "" Then
             MsgBox("Please enter the Password as all data is required", MsgBoxStyle.Exclamation, "Data Missing")
             password.Focus()
+        ElseIf (host.Text & port.Text & username.Text & password.Text).Contains(":") Then
+            MsgBox("Please enter the data without "":"" as it separates the fields", MsgBoxStyle.Exclamation, "Data Error")
+        ElseIf ListBox1.SelectedIndex = -1 Then
+            MsgBox("Please select the server line to edit.", MsgBoxStyle.Exclamation, "Selection Error!")
         Else
             If ComboBox1.Text = "NewCamd" Then
                 info = "newcamd:" & host.Text & ":" & port.Text & ":1/0000/0000:" & username.Text & ":" & password.Text & ":0102030405060708091011121314"

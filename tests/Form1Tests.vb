@@ -59,14 +59,14 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub LoadReportsAMissingFileAndMarksAnEmptyOne()
+    Public Sub LoadReportsAMissingOrEmptyFile()
         list.Items.Add("kept")
         Assert.Equal({"Error"}, Click("Button1"))
         Assert.Equal({"kept"}, Items())
 
         File.WriteAllText("cardclient.conf", "")
-        Click("Button1")
-        Assert.Equal({"File is empty"}, Items())
+        Assert.Equal({"No Data"}, Click("Button1"))
+        Assert.Empty(Items())
     End Sub
 
     <Fact>
